@@ -16,13 +16,16 @@ Public Class JobTests
 
     <Fact>
     Public Sub ResourcesReturnPlaceholderBitmaps()
-        For Each lookupCulture In {Nothing, New CultureInfo("fr-FR")}
-            Resources2.Culture = lookupCulture
-            For Each image In {Resources2.clothing, Resources2.city, Resources2.Electronics, Resources2.Image4}
-                Assert.Equal(New Drawing.Size(16, 16), image.Size)
+        Try
+            For Each lookupCulture In {Nothing, New CultureInfo("fr-FR")}
+                Resources2.Culture = lookupCulture
+                For Each image In {Resources2.clothing, Resources2.city, Resources2.Electronics, Resources2.Image4}
+                    Assert.Equal(New Drawing.Size(16, 16), image.Size)
+                Next
             Next
-        Next
-        Resources2.Culture = Nothing
+        Finally
+            Resources2.Culture = Nothing
+        End Try
     End Sub
 
     <Fact>
